@@ -45,7 +45,7 @@ Public Class FrmKullaniciGiris
     Sub okcconnect()
         Dim msgPrefix As String = "BAĞLANTI HATASI: "
         Try
-            Program.ParamIp = "192.168.100.133"
+            Program.ParamIp = ConfigurationManager.AppSettings("ParamIp")
             Program.ParamPort = "4444"
             Program.ParamCalId = "FT40020499"
             If Program.OKC.ToUpper = "TRUE" Then
@@ -597,7 +597,7 @@ Public Class FrmKullaniciGiris
 
             Islemler.LayoutPath = Application.StartupPath & "/users"
             Program.ParamPort = "4444"
-            Program.ParamIp = "192.168.100.133"
+            Program.ParamIp = ConfigurationManager.AppSettings("ParamIp")
             Program.ParamCalId = "FT40020499"
             BarStaticItem1.Caption = Program.ParamCalId
             BarStaticItem2.Caption = Program.ParamIp

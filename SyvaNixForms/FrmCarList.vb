@@ -1,0 +1,6 @@
+Public Class FrmCarList
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

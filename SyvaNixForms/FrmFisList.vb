@@ -1,0 +1,6 @@
+Public Class FrmFisList
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+Public Class FrmGunSonuGiris
+
+    Public Sub New(ByVal fbridge As IBridge)
+        InitializeComponent()
+    End Sub
+End Class

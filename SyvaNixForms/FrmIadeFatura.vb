@@ -1,0 +1,6 @@
+Public Class FrmIadeFatura
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+Public Class FrmKasaHarList
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

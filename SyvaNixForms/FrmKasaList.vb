@@ -1,0 +1,6 @@
+Public Class FrmKasaList
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+Public Class FrmKullaniciInfo
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,6 @@
+Public Class FrmStkList
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

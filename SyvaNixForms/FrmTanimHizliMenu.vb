@@ -1,0 +1,6 @@
+Public Class FrmTanimHizliMenu
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

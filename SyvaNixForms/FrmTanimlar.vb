@@ -1,0 +1,6 @@
+Public Class FrmTanimlar
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

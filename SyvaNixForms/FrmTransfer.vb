@@ -1,0 +1,6 @@
+Public Class FrmTransfer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+End Class

@@ -1,0 +1,280 @@
+' Stand-in for DevExpress.XtraEditors: forms, buttons, editors, labels, pictures and panels built on
+' the Windows Forms controls, with the members the program sets.
+Imports DevExpress.Utils
+
+Namespace DevExpress.XtraEditors
+    Public Enum ImageAlignToText
+        None
+        TopCenter
+    End Enum
+
+    Public Enum LabelAutoSizeMode
+        [Default]
+        None
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Class FormIconOptions
+        Friend Owner As Form
+        Public Property Icon As Icon
+            Get
+                Return Owner.Icon
+            End Get
+            Set(ByVal value As Icon)
+                Owner.Icon = value
+            End Set
+        End Property
+    End Class
+
+    Public Class XtraForm
+        Inherits Form
+
+        Public Sub New()
+            Appearance = New AppearanceObject(Me)
+            IconOptions.Owner = Me
+        End Sub
+
+        Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
+        Public ReadOnly Property IconOptions As New FormIconOptions
+        Public ReadOnly Property Appearance As AppearanceObject
+    End Class
+
+    Public Class SimpleButton
+        Inherits Button
+
+        Public Sub New()
+            Appearance = New AppearanceObject(Me)
+            ImageOptions.Owner = Me
+        End Sub
+
+        Public ReadOnly Property Appearance As AppearanceObject
+        Public ReadOnly Property ImageOptions As New ImageOptions
+        Public Property StyleController As Object
+    End Class
+
+    ''' <summary>Settings of an editor; those with a meaning for the owning control are applied to it.</summary>
+    Public Class RepositoryItem
+        Implements ISupportInitialize
+
+        Private ReadOnly owner As Object
+        Private style As Controls.TextEditStyles
+        Private sizing As Controls.PictureSizeMode
+
+        Public Sub New(ByVal owner As Control)
+            Me.owner = owner
+            Appearance = New AppearanceObject(owner)
+        End Sub
+
+        Public ReadOnly Property Appearance As AppearanceObject
+        Public ReadOnly Property Buttons As New List(Of Controls.EditorButton)
+        Public Property NullValuePrompt As String
+        Public Property AllowFocused As Boolean = True
+        Public Property AllowZoom As DefaultBoolean
+        Public Property BorderStyle As Controls.BorderStyles
+        Public Property Padding As Padding
+        Public Property ShowCameraMenuItem As Controls.CameraMenuItemVisibility
+        Public Property ShowMenu As Boolean
+        Public Property ShowZoomSubMenu As DefaultBoolean
+        Public Property [ReadOnly] As Boolean
+
+        ''' <summary>The items of the owning combo box.</summary>
+        Public ReadOnly Property Items As ComboBox.ObjectCollection
+            Get
+                Return owner.Items
+            End Get
+        End Property
+
+        Public Property PasswordChar As Char
+            Get
+                Return owner.PasswordChar
+            End Get
+            Set(ByVal value As Char)
+                owner.PasswordChar = value
+            End Set
+        End Property
+
+        Public Property TextEditStyle As Controls.TextEditStyles
+            Get
+                Return style
+            End Get
+            Set(ByVal value As Controls.TextEditStyles)
+                style = value
+                If TypeOf owner Is ComboBox AndAlso value = Controls.TextEditStyles.DisableTextEditor Then owner.DropDownStyle = ComboBoxStyle.DropDownList
+            End Set
+        End Property
+
+        Public Property SizeMode As Controls.PictureSizeMode
+            Get
+                Return sizing
+            End Get
+            Set(ByVal value As Controls.PictureSizeMode)
+                sizing = value
+                owner.SizeMode = If(value = Controls.PictureSizeMode.Clip, PictureBoxSizeMode.Normal, PictureBoxSizeMode.Zoom)
+            End Set
+        End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class TextEdit
+        Inherits TextBox
+
+        Public Sub New()
+            Properties = New RepositoryItem(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As RepositoryItem
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As Object)
+                Text = Convert.ToString(value)
+            End Set
+        End Property
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter Then Parent.SelectNextControl(Me, True, True, True, True)
+        End Sub
+    End Class
+
+    Public Class ButtonEdit
+        Inherits TextEdit
+    End Class
+
+    Public Class MemoEdit
+        Inherits TextEdit
+
+        Public Sub New()
+            Multiline = True
+        End Sub
+    End Class
+
+    Public Class ComboBoxEdit
+        Inherits ComboBox
+
+        Public Sub New()
+            Properties = New RepositoryItem(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As RepositoryItem
+
+        ''' <summary>The selected item, else the typed text; Nothing when the box is empty.</summary>
+        Public Property EditValue As Object
+            Get
+                If SelectedItem IsNot Nothing Then Return SelectedItem
+                Return If(Text = "", Nothing, Text)
+            End Get
+            Set(ByVal value As Object)
+                Text = Convert.ToString(value)
+            End Set
+        End Property
+    End Class
+
+    Public Class LabelControl
+        Inherits Label
+
+        Public Sub New()
+            Appearance = New AppearanceObject(Me)
+            ImageOptions.Owner = Me
+        End Sub
+
+        Public ReadOnly Property Appearance As AppearanceObject
+        Public ReadOnly Property ImageOptions As New ImageOptions
+        Public Shadows Property AutoSizeMode As LabelAutoSizeMode
+    End Class
+
+    Public Class PictureEdit
+        Inherits PictureBox
+
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+            Properties = New RepositoryItem(Me)
+        End Sub
+
+        Public ReadOnly Property Properties As RepositoryItem
+        Public Property MenuManager As Object
+
+        ''' <summary>The picture shown.</summary>
+        Public Property EditValue As Object
+            Get
+                Return Image
+            End Get
+            Set(ByVal value As Object)
+                Image = TryCast(value, Image)
+            End Set
+        End Property
+    End Class
+
+    Public Class PanelControl
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub New()
+            Appearance = New AppearanceObject(Me)
+        End Sub
+
+        Public ReadOnly Property Appearance As AppearanceObject
+        Public Shadows Property BorderStyle As Controls.BorderStyles
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
+
+Namespace DevExpress.XtraEditors.Controls
+    Public Enum BorderStyles
+        [Default]
+        NoBorder
+        Simple
+    End Enum
+
+    Public Enum ButtonPredefines
+        Glyph
+        Combo
+        Delete
+    End Enum
+
+    Public Enum CameraMenuItemVisibility
+        Auto
+        Always
+        Never
+    End Enum
+
+    Public Enum PictureSizeMode
+        Clip
+        Stretch
+        Zoom
+        Squeeze
+    End Enum
+
+    Public Enum TextEditStyles
+        Standard
+        DisableTextEditor
+        HideTextEditor
+    End Enum
+
+    Public Class EditorButtonImageOptions
+        Inherits ImageOptions
+    End Class
+
+    ''' <summary>A button of an editor; only its kind is kept.</summary>
+    Public Class EditorButton
+        Public Sub New(ByVal kind As ButtonPredefines, ByVal caption As String, ByVal width As Integer, ByVal enabled As Boolean, ByVal visible As Boolean, ByVal isLeft As Boolean, ByVal imageOptions As EditorButtonImageOptions, ByVal shortcut As KeyShortcut, ByVal appearance As AppearanceObject, ByVal appearanceHovered As AppearanceObject, ByVal appearancePressed As AppearanceObject, ByVal appearanceDisabled As AppearanceObject, ByVal toolTip As String, ByVal tag As Object, ByVal superTip As Object, ByVal toolTipAnchor As ToolTipAnchor)
+            Me.Kind = kind
+        End Sub
+
+        Public ReadOnly Property Kind As ButtonPredefines
+    End Class
+End Namespace

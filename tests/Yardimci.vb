@@ -1,0 +1,71 @@
+Imports System.Reflection
+
+''' <summary>
+''' Test helpers: a watcher that closes the modal message boxes (keeping their texts) and hands the
+''' other open forms to the test, and reflection for the handlers the forms keep private.
+''' </summary>
+Public Module Yardimci
+    Public ReadOnly Mesajlar As New List(Of String)
+    Private WithEvents saat As Timer
+    Private isleyici As Func(Of Form, Boolean)
+    Private ReadOnly islenen As New HashSet(Of Form)
+
+    ''' <summary>From now on closes each message box and offers the other open forms to handler until it takes them.</summary>
+    Public Sub Izle(Optional ByVal handler As Func(Of Form, Boolean) = Nothing)
+        isleyici = handler
+        If saat Is Nothing Then saat = New Timer With {.Interval = 100}
+        saat.Start()
+    End Sub
+
+    ''' <summary>Closes the open message boxes; when there are none, offers the other forms.</summary>
+    Private Sub Saat_Tick(sender As Object, e As EventArgs) Handles saat.Tick
+        Dim acik As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso Not islenen.Contains(f)).ToList()
+        Dim kutular As List(Of Form) = acik.Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+        For Each f As Form In kutular
+            islenen.Add(f)
+            Mesajlar.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+            f.Close()
+        Next
+        If kutular.Count > 0 OrElse isleyici Is Nothing Then Return
+        For Each f As Form In acik
+            islenen.Add(f)
+            If Not isleyici(f) Then islenen.Remove(f)
+        Next
+    End Sub
+
+    ''' <summary>Presses the button with this text on a form (a flyout box, say).</summary>
+    Public Sub Bas(ByVal f As Form, ByVal text As String)
+        f.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
+    End Sub
+
+    ''' <summary>Runs the messages until cond holds, at most the given seconds.</summary>
+    Public Function Bekle(ByVal cond As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do Until cond() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+        Return cond()
+    End Function
+
+    ''' <summary>Calls a private handler of a form as its event would.</summary>
+    Public Function Cagir(ByVal target As Object, ByVal method As String, ParamArray args As Object()) As Object
+        Return target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ''' <summary>Stops the watcher, closes every form a test left open and forgets the device link, as a new start would.</summary>
+    Public Sub Temizle()
+        If saat IsNot Nothing Then saat.Stop()
+        isleyici = Nothing
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        islenen.Clear()
+        Mesajlar.Clear()
+        For Each field As String In {"conn", "printerk"}
+            GetType(FrmKullaniciGiris).GetField(field, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
+        Next
+        GetType(FrmKullaniciGiris).GetField("isMatchedBefore", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, False)
+        CPResponse.Bridge = Nothing
+    End Sub
+End Module
