@@ -399,6 +399,7 @@ Public Class FrmKullaniciGiris
                 Program.touchmode = 0
                 Dim arsuf As New FrmAnaMenu(Me)
                 arsuf.ShowDialog()
+                Close()
 
             Catch ex As Exception
                 Try
@@ -593,7 +594,7 @@ Public Class FrmKullaniciGiris
 
     Private Sub FrmKullaniciGiris_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-
+            Timer1.Start()
 
             Islemler.LayoutPath = Application.StartupPath & "/users"
             Program.ParamPort = "4444"

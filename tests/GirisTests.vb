@@ -19,6 +19,8 @@ Public Class GirisTests
         Dim f As New FrmKullaniciGiris()
         f.Show()
         f.ActiveControl = f.txtkasano
+        f.txtkasano.Text = ""
+        f.txtsifre.Text = ""
         f.SimpleButton8.PerformClick()
         f.SimpleButton9.PerformClick()
         Assert.Equal("12", f.txtkasano.Text)

@@ -33,6 +33,21 @@ Public Module Yardimci
         Next
     End Sub
 
+    ''' <summary>Runs the program from its start; True when it ended by itself within the given seconds.</summary>
+    Public Function ProgramiCalistir(ByVal seconds As Integer) As Boolean
+        Dim bitti As Boolean = True
+        Dim bekci As New Timer With {.Interval = seconds * 1000}
+        AddHandler bekci.Tick, Sub()
+                                   bekci.Stop()
+                                   bitti = False
+                                   Application.ExitThread()
+                               End Sub
+        bekci.Start()
+        GetType(FrmKullaniciGiris).Assembly.EntryPoint.Invoke(Nothing, Nothing)
+        bekci.Stop()
+        Return bitti
+    End Function
+
     ''' <summary>Presses the button with this text on a form (a flyout box, say).</summary>
     Public Sub Bas(ByVal f As Form, ByVal text As String)
         f.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
@@ -67,5 +82,6 @@ Public Module Yardimci
         Next
         GetType(FrmKullaniciGiris).GetField("isMatchedBefore", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, False)
         CPResponse.Bridge = Nothing
+        SyvaNixLibrary.Program.ParamTblDepo = New DataTable()
     End Sub
 End Module

@@ -311,7 +311,8 @@ Namespace DevExpress.XtraBars.Docking2010.Customization
 End Namespace
 
 Namespace DevExpress.XtraSplashScreen
-    ''' <summary>Shows one splash form at a time.</summary>
+    ''' <summary>Shows one splash form at a time. CloseForm disposes it, as Mono keeps a form open
+    ''' that is only asked to close while another form is modal.</summary>
     Public Class SplashScreenManager
         Private Shared splash As Form
 
@@ -323,7 +324,7 @@ Namespace DevExpress.XtraSplashScreen
         End Sub
 
         Public Shared Sub CloseForm()
-            If splash IsNot Nothing Then splash.Close()
+            If splash IsNot Nothing Then splash.Dispose()
             splash = Nothing
         End Sub
     End Class

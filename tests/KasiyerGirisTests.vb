@@ -1,0 +1,109 @@
+Imports System.IO
+
+''' <summary>The login jobs against the SQL Server stand-in and the schema's first depot and cashier.</summary>
+Public Class KasiyerGirisTests
+    Private ReadOnly kullaniciDosyasi As String = Path.Combine(Application.StartupPath, "users", My.Computer.Name.Trim() & ".txt")
+
+    ''' <summary>Logs in on a shown login screen; menuda runs while the main menu is open, which is then closed (after the watcher's tick) with "Tamam".</summary>
+    Private Sub GirisYap(ByVal f As FrmKullaniciGiris, ByVal kod As String, ByVal sifre As String, ByVal depo As Integer, Optional ByVal menuda As Action(Of FrmAnaMenu) = Nothing)
+        Izle(Function(x)
+                 If TypeOf x Is FrmAnaMenu Then
+                     If menuda IsNot Nothing Then menuda(DirectCast(x, FrmAnaMenu))
+                     x.BeginInvoke(New Action(AddressOf x.Close))
+                     Return True
+                 End If
+                 If x.Text <> "OBREDEX Tech Hızlı Satış" Then Return False
+                 Bas(x, "&Tamam")
+                 Return True
+             End Function)
+        f.txtkasano.Text = kod
+        f.txtsifre.Text = sifre
+        f.txtisyeri.SelectedIndex = depo
+        f.SimpleButton17.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub GirisEkraniDepolariYazarVeExitDosyasiniYazar()
+        File.Delete(Path.Combine(Application.StartupPath, "exit.obredex"))
+        Izle()
+        Dim f As New FrmKullaniciGiris()
+        f.Show()
+        Assert.Equal({"MERKEZ"}, f.txtisyeri.Properties.Items.Cast(Of String)())
+        Assert.Equal(IO.Ports.SerialPort.GetPortNames(), f.txtPortList.Properties.Items.Cast(Of String)())
+        Assert.Equal("0", File.ReadAllText(Path.Combine(Application.StartupPath, "exit.obredex")))
+        Assert.Empty(Mesajlar)
+    End Sub
+
+    <Fact>
+    Public Sub DogruSifreMenuyuKasiyerinAdiylaAcarVeKullaniciDosyasiniYazar()
+        File.Delete(kullaniciDosyasi)
+        Dim f As New FrmKullaniciGiris()
+        f.Show()
+        Dim ad As String = Nothing, departman As String = Nothing, girisGorunur As Boolean = True, acilis As Boolean = True
+        GirisYap(f, "1", "1234", 0, Sub(menu)
+                                        ad = menu.txtKulKod.Text
+                                        departman = menu.txtdepartman.Text
+                                        girisGorunur = f.Visible
+                                        acilis = Not Bekle(Function() Not Application.OpenForms.OfType(Of SyvaNixForms.FrmKarsilama)().Any(), 3)
+                                    End Sub)
+        Assert.Equal("AYŞE DEMİR", ad)
+        Assert.Equal("Kasiyer", departman)
+        Assert.False(girisGorunur)
+        Assert.False(acilis)
+        Assert.Equal("1", File.ReadAllLines(kullaniciDosyasi)(0))
+        Assert.Equal("MERKEZ", File.ReadAllLines(kullaniciDosyasi)(1))
+
+        Dim yeni As New FrmKullaniciGiris()
+        Izle()
+        yeni.Show()
+        Assert.True(Bekle(Function() yeni.txtsifre.Focused))
+        Assert.Equal("1", yeni.txtkasano.Text)
+        Assert.Equal("MERKEZ", yeni.txtisyeri.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HataliGirislerMesajVerirMenuyuAcmaz()
+        Dim f As New FrmKullaniciGiris()
+        f.Show()
+        Dim menuAcildi As Boolean = False
+        GirisYap(f, "", "1234", 0, Sub(m) menuAcildi = True)
+        Assert.True(f.txtkasano.Focused)
+        GirisYap(f, "1", " ", 0, Sub(m) menuAcildi = True)
+        Assert.True(f.txtsifre.Focused)
+        GirisYap(f, "1", "9999", 0, Sub(m) menuAcildi = True)
+        Assert.True(Bekle(Function() Mesajlar.Count = 1))
+        Assert.Equal("Kullanıcı Adı veya Şifre Hatalı ...", Mesajlar(0))
+        GirisYap(f, "1", "1234", -1, Sub(m) menuAcildi = True)
+        Assert.True(Bekle(Function() Mesajlar.Count = 2))
+        Assert.StartsWith("İŞLEM BAŞARISIZ: ", Mesajlar(1))
+        Assert.False(menuAcildi)
+        Assert.True(f.Visible)
+        Assert.False(Application.OpenForms.OfType(Of SyvaNixForms.FrmKarsilama)().Any())
+    End Sub
+
+    <Fact>
+    Public Sub AnaMenuKapanincaProgramBiter()
+        Izle(Function(x)
+                 If TypeOf x IsNot FrmKullaniciGiris Then Return False
+                 Dim f As FrmKullaniciGiris = DirectCast(x, FrmKullaniciGiris)
+                 f.BeginInvoke(New Action(Sub() GirisYap(f, "1", "1234", 0)))
+                 Return True
+             End Function)
+        Assert.True(ProgramiCalistir(20))
+    End Sub
+
+    <Fact>
+    Public Sub ExitDosyasinaBirYazilincaProgramKapanir()
+        Dim dosya As String = Path.Combine(Application.StartupPath, "exit.obredex")
+        Izle(Function(x)
+                 If TypeOf x IsNot FrmKullaniciGiris Then Return False
+                 File.WriteAllText(dosya, "1")
+                 Return True
+             End Function)
+        Try
+            Assert.True(ProgramiCalistir(10))
+        Finally
+            File.WriteAllText(dosya, "0")
+        End Try
+    End Sub
+End Class
