@@ -420,7 +420,7 @@ Public Class FrmAnaMenu
 
     Private Sub TileItem1_ItemClick(sender As Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItem1.ItemClick
         Try
-
+            SimpleButton2_Click(sender, e)
         Catch ex As Exception
 
         End Try

@@ -4,24 +4,6 @@ Imports System.IO
 Public Class KasiyerGirisTests
     Private ReadOnly kullaniciDosyasi As String = Path.Combine(Application.StartupPath, "users", My.Computer.Name.Trim() & ".txt")
 
-    ''' <summary>Logs in on a shown login screen; menuda runs while the main menu is open, which is then closed (after the watcher's tick) with "Tamam".</summary>
-    Private Sub GirisYap(ByVal f As FrmKullaniciGiris, ByVal kod As String, ByVal sifre As String, ByVal depo As Integer, Optional ByVal menuda As Action(Of FrmAnaMenu) = Nothing)
-        Izle(Function(x)
-                 If TypeOf x Is FrmAnaMenu Then
-                     If menuda IsNot Nothing Then menuda(DirectCast(x, FrmAnaMenu))
-                     x.BeginInvoke(New Action(AddressOf x.Close))
-                     Return True
-                 End If
-                 If x.Text <> "OBREDEX Tech Hızlı Satış" Then Return False
-                 Bas(x, "&Tamam")
-                 Return True
-             End Function)
-        f.txtkasano.Text = kod
-        f.txtsifre.Text = sifre
-        f.txtisyeri.SelectedIndex = depo
-        f.SimpleButton17.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub GirisEkraniDepolariYazarVeExitDosyasiniYazar()
         File.Delete(Path.Combine(Application.StartupPath, "exit.obredex"))

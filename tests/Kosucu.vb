@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Runs every &lt;Fact&gt; of this assembly on the one UI thread, in name order, and ends with the line
-''' "N passed, N failed".
+''' "N passed, N failed". An argument runs only the tests whose names hold it; "-name", all the others.
 ''' </summary>
 Module Kosucu
     <STAThread>
@@ -15,7 +15,7 @@ Module Kosucu
                     Select m
         For Each m As MethodInfo In tests
             Dim name As String = m.DeclaringType.Name & "." & m.Name
-            If args.Length > 0 AndAlso Not name.Contains(args(0)) Then Continue For
+            If args.Length > 0 AndAlso name.Contains(args(0).TrimStart("-"c)) = args(0).StartsWith("-") Then Continue For
             Try
                 m.Invoke(Activator.CreateInstance(m.DeclaringType), Nothing)
                 passed += 1

@@ -48,6 +48,24 @@ Public Module Yardimci
         Return bitti
     End Function
 
+    ''' <summary>Logs in on a shown login screen; menuda runs while the main menu is open, which is then closed (after the watcher's tick) with "Tamam".</summary>
+    Public Sub GirisYap(ByVal f As FrmKullaniciGiris, ByVal kod As String, ByVal sifre As String, ByVal depo As Integer, Optional ByVal menuda As Action(Of FrmAnaMenu) = Nothing)
+        Izle(Function(x)
+                 If TypeOf x Is FrmAnaMenu Then
+                     If menuda IsNot Nothing Then menuda(DirectCast(x, FrmAnaMenu))
+                     x.BeginInvoke(New Action(AddressOf x.Close))
+                     Return True
+                 End If
+                 If x.Text <> "OBREDEX Tech Hızlı Satış" Then Return False
+                 Bas(x, "&Tamam")
+                 Return True
+             End Function)
+        f.txtkasano.Text = kod
+        f.txtsifre.Text = sifre
+        f.txtisyeri.SelectedIndex = depo
+        f.SimpleButton17.PerformClick()
+    End Sub
+
     ''' <summary>Presses the button with this text on a form (a flyout box, say).</summary>
     Public Sub Bas(ByVal f As Form, ByVal text As String)
         f.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
@@ -77,11 +95,22 @@ Public Module Yardimci
         Next
         islenen.Clear()
         Mesajlar.Clear()
+        If FrmKullaniciGirisBaglanti() IsNot Nothing Then FrmKullaniciGirisBaglanti().Close()
         For Each field As String In {"conn", "printerk"}
             GetType(FrmKullaniciGiris).GetField(field, BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
         Next
         GetType(FrmKullaniciGiris).GetField("isMatchedBefore", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, False)
         CPResponse.Bridge = Nothing
         SyvaNixLibrary.Program.ParamTblDepo = New DataTable()
+        Dim ayarlar As New SyvaNixLibrary.Program()
     End Sub
+
+    Private Function FrmKullaniciGirisBaglanti() As IConnection
+        Return CType(GetType(FrmKullaniciGiris).GetField("conn", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), IConnection)
+    End Function
+
+    ''' <summary>The login screen's device log.</summary>
+    Public Function OkcLog(ByVal f As FrmKullaniciGiris) As String
+        Return CType(GetType(FrmKullaniciGiris).GetProperty("txtLog", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), RichTextBox).Text
+    End Function
 End Module
