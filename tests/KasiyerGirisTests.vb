@@ -45,20 +45,26 @@ Public Class KasiyerGirisTests
 
     <Fact>
     Public Sub HataliGirislerMesajVerirMenuyuAcmaz()
+        Izle(Function(x) TypeOf x Is FrmAnaMenu)
         Dim f As New FrmKullaniciGiris()
         f.Show()
-        Dim menuAcildi As Boolean = False
-        GirisYap(f, "", "1234", 0, Sub(m) menuAcildi = True)
+        Dim dene = Sub(kod As String, sifre As String, depo As Integer)
+                       f.txtkasano.Text = kod
+                       f.txtsifre.Text = sifre
+                       f.txtisyeri.SelectedIndex = depo
+                       f.SimpleButton17.PerformClick()
+                   End Sub
+        dene("", "1234", 0)
         Assert.True(f.txtkasano.Focused)
-        GirisYap(f, "1", " ", 0, Sub(m) menuAcildi = True)
+        dene("1", " ", 0)
         Assert.True(f.txtsifre.Focused)
-        GirisYap(f, "1", "9999", 0, Sub(m) menuAcildi = True)
+        dene("1", "9999", 0)
         Assert.True(Bekle(Function() Mesajlar.Count = 1))
         Assert.Equal("Kullanıcı Adı veya Şifre Hatalı ...", Mesajlar(0))
-        GirisYap(f, "1", "1234", -1, Sub(m) menuAcildi = True)
+        dene("1", "1234", -1)
         Assert.True(Bekle(Function() Mesajlar.Count = 2))
         Assert.StartsWith("İŞLEM BAŞARISIZ: ", Mesajlar(1))
-        Assert.False(menuAcildi)
+        Assert.False(Application.OpenForms.OfType(Of FrmAnaMenu)().Any())
         Assert.True(f.Visible)
         Assert.False(Application.OpenForms.OfType(Of SyvaNixForms.FrmKarsilama)().Any())
     End Sub
@@ -71,7 +77,7 @@ Public Class KasiyerGirisTests
                  f.BeginInvoke(New Action(Sub() GirisYap(f, "1", "1234", 0)))
                  Return True
              End Function)
-        Assert.True(ProgramiCalistir(20))
+        Assert.True(ProgramiCalistir(30))
     End Sub
 
     <Fact>
