@@ -136,11 +136,12 @@ Public Module Yardimci
         Return CType(GetType(FrmKullaniciGiris).GetProperty("txtLog", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), RichTextBox).Text
     End Function
 
-    ''' <summary>Stops the watcher, closes every form a test left open and forgets the device link and settings, as a new start would.</summary>
+    ''' <summary>Stops the watcher, disposes every form a test saw or left open (Mono's finalizer of an owned
+    ''' form fails once its owner is gone) and forgets the device link and settings, as a new start would.</summary>
     Public Sub Temizle()
         If saat IsNot Nothing Then saat.Stop()
         isleyiciler.Clear()
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        For Each f As Form In islenen.Concat(Application.OpenForms.Cast(Of Form)()).ToList()
             f.Dispose()
         Next
         islenen.Clear()

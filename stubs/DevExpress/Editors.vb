@@ -38,6 +38,14 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
         Public ReadOnly Property IconOptions As New FormIconOptions
         Public ReadOnly Property Appearance As AppearanceObject
+
+        ''' <summary>
+        ''' Skipped when the finalizer calls it: Mono's Form then detaches from an owner that may be
+        ''' disposed already, and the layout that follows fails on the finalizer thread.
+        ''' </summary>
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     Public Class SimpleButton
