@@ -277,12 +277,9 @@ Namespace DevExpress.XtraEditors.Controls
         Inherits ImageOptions
     End Class
 
-    ''' <summary>A button of an editor; only its kind is kept.</summary>
+    ''' <summary>A button of an editor; the stand-in does not draw it.</summary>
     Public Class EditorButton
         Public Sub New(ByVal kind As ButtonPredefines, ByVal caption As String, ByVal width As Integer, ByVal enabled As Boolean, ByVal visible As Boolean, ByVal isLeft As Boolean, ByVal imageOptions As EditorButtonImageOptions, ByVal shortcut As KeyShortcut, ByVal appearance As AppearanceObject, ByVal appearanceHovered As AppearanceObject, ByVal appearancePressed As AppearanceObject, ByVal appearanceDisabled As AppearanceObject, ByVal toolTip As String, ByVal tag As Object, ByVal superTip As Object, ByVal toolTipAnchor As ToolTipAnchor)
-            Me.Kind = kind
         End Sub
-
-        Public ReadOnly Property Kind As ButtonPredefines
     End Class
 End Namespace

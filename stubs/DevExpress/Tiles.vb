@@ -16,12 +16,6 @@ Namespace DevExpress.XtraEditors
 
     Public Class TileItemEventArgs
         Inherits EventArgs
-
-        Public Sub New(ByVal item As TileItem)
-            Me.Item = item
-        End Sub
-
-        Public ReadOnly Property Item As TileItem
     End Class
 
     Public Class TileItemElement
@@ -45,7 +39,7 @@ Namespace DevExpress.XtraEditors
 
         ''' <summary>Raises ItemClick, as a click on the tile does.</summary>
         Public Sub PerformItemClick()
-            RaiseEvent ItemClick(Me, New TileItemEventArgs(Me))
+            RaiseEvent ItemClick(Me, New TileItemEventArgs())
         End Sub
     End Class
 

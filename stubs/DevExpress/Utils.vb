@@ -26,9 +26,7 @@ Namespace DevExpress.Utils
 
     Public Class KeyShortcut
         Public Sub New(ByVal key As Keys)
-            Me.Key = key
         End Sub
-        Public ReadOnly Property Key As Keys
     End Class
 
     Public Class AppearanceOptions
