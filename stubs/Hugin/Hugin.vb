@@ -21,7 +21,6 @@ End Namespace
 Namespace Hugin.POS.CompactPrinter.FP300.Enum
     Public Enum IPProtocol
         TCP
-        UDP
     End Enum
 End Namespace
 
