@@ -14,12 +14,23 @@ Public Class CariKasaTests
             End Sub)
     End Sub
 
+    ''' <summary>Opens a screen the menu shows as its MDI child: it stands in front of the tiles, and they in front again once it closes.</summary>
+    Private Shared Sub Pencerede(Of T As Form)(ByVal m As FrmAnaMenu, ByVal handler As String, ByVal govde As Action(Of T))
+        Dim onde = Function() m.Controls.GetChildIndex(m.Controls.OfType(Of MdiClient)().Single()) < m.Controls.GetChildIndex(m.TileControl1)
+        Ekranda(Of T)(Sub() Cagir(m, handler, Nothing, EventArgs.Empty),
+            Sub(x)
+                Assert.Same(m, x.MdiParent)
+                Assert.True(onde())
+                govde(x)
+            End Sub)
+        Assert.False(onde())
+    End Sub
+
     <Fact>
     Public Sub YeniMusteriKaydedilirVeListedeGorunur()
         Menude(Sub(f, m)
-                   Ekranda(Of FrmCarKart)(Sub() Cagir(m, "AccordionControlElement5_Click", Nothing, EventArgs.Empty),
+                   Pencerede(Of FrmCarKart)(m, "AccordionControlElement5_Click",
                        Sub(c)
-                           Assert.Same(m, c.MdiParent)
                            c.txtAdi.Text = "Kodsuz"
                            c.btnKaydet.PerformClick()
                            Assert.Equal("Müşteri Kodu Boş Olamaz ...", Mesajlar.Single())
@@ -29,9 +40,8 @@ Public Class CariKasaTests
                            c.btnKaydet.PerformClick()
                            Assert.Equal("", c.txtKod.Text)
                        End Sub)
-                   Ekranda(Of FrmCarList)(Sub() Cagir(m, "AccordionControlElement6_Click", Nothing, EventArgs.Empty),
+                   Pencerede(Of FrmCarList)(m, "AccordionControlElement6_Click",
                        Sub(l)
-                           Assert.Same(m, l.MdiParent)
                            Assert.Contains("YC1/Yeni Müşteri/0212", l.grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value & "/" & r.Cells(1).Value & "/" & r.Cells(2).Value)))
                        End Sub)
                End Sub)
@@ -54,9 +64,9 @@ Public Class CariKasaTests
                    Hareket(m, "AccordionControlElement3_Click_1", "KA", "KC1", "100")
                    Hareket(m, "AccordionControlElement5_Click_1", "KA", "KC1", "30")
                    Hareket(m, "AccordionControlElement21_Click", "KA", "KB", "20")
-                   Ekranda(Of FrmKasaList)(Sub() Cagir(m, "AccordionControlElement11_Click", Nothing, EventArgs.Empty),
+                   Pencerede(Of FrmKasaList)(m, "AccordionControlElement11_Click",
                        Sub(l) Assert.Equal({"KA=50", "KB=21"}, l.grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells(0).Value.ToString().StartsWith("K")).Select(Function(r) CStr(r.Cells(0).Value & "=" & CDec(r.Cells(2).Value)))))
-                   Ekranda(Of FrmKasaHarList)(Sub() Cagir(m, "AccordionControlElement12_Click", Nothing, EventArgs.Empty),
+                   Pencerede(Of FrmKasaHarList)(m, "AccordionControlElement12_Click",
                        Sub(l) Assert.Equal(Today.AddYears(-5), CDate(l.grid.Rows(l.grid.Rows.Count - 1).Cells("KHRTARIH").Value)))
                End Sub)
         Dim har As DataTable = Sql("OBREDEX", "SELECT KHRTIP, KHRKASKOD, KHRHEDEFKASKOD, KHRCARKOD FROM KASAHAR WHERE KHRKASKOD = 'KA' ORDER BY KHRTUTAR DESC")
@@ -69,9 +79,8 @@ Public Class CariKasaTests
         Menude(Sub(f, m)
                    Ekranda(Of FrmOdemTipList)(Sub() Cagir(m, "AccordionControlElement14_Click", Nothing, EventArgs.Empty),
                        Sub(l) Assert.Equal({"POS"}, l.grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString())))
-                   Ekranda(Of FrmStkList)(Sub() Cagir(m, "AccordionControlElement9_Click", Nothing, EventArgs.Empty),
+                   Pencerede(Of FrmStkList)(m, "AccordionControlElement9_Click",
                        Sub(l)
-                           Assert.Same(m, l.MdiParent)
                            Assert.Contains("UL1/Liste Ürünü/8690200/3.25", l.grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value & "/" & r.Cells(1).Value & "/" & r.Cells(2).Value & "/" & CDec(r.Cells(3).Value).ToString(Globalization.CultureInfo.InvariantCulture))))
                        End Sub)
                End Sub)

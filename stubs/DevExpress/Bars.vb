@@ -200,7 +200,7 @@ Namespace DevExpress.XtraBars.Navigation
 End Namespace
 
 Namespace DevExpress.XtraBars.Docking2010
-    ''' <summary>Makes its MdiParent an MDI container, so the screens opened in it show as its children.</summary>
+    ''' <summary>Makes its MdiParent an MDI container, so the screens opened in it show as its children, in front of its other controls while one is open.</summary>
     Public Class DocumentManager
         Inherits Component
         Implements ISupportInitialize
@@ -221,6 +221,9 @@ Namespace DevExpress.XtraBars.Docking2010
             Set(ByVal value As Form)
                 parent = value
                 parent.IsMdiContainer = True
+                Dim alan As MdiClient = parent.Controls.OfType(Of MdiClient)().First()
+                AddHandler alan.ControlAdded, Sub() alan.BringToFront()
+                AddHandler alan.ControlRemoved, Sub() If alan.Controls.Count = 0 Then alan.SendToBack()
             End Set
         End Property
 
