@@ -40,6 +40,15 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As AppearanceObject
 
         ''' <summary>
+        ''' A form shown (not as a dialog) while a modal form is active is owned by it: an X window manager
+        ''' otherwise keeps the modal form, whose own owner is hidden, in front of it. Windows shows it in front.
+        ''' </summary>
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            If Not Modal AndAlso MdiParent Is Nothing AndAlso ActiveForm IsNot Nothing AndAlso ActiveForm.Modal Then Owner = ActiveForm
+            MyBase.OnLoad(e)
+        End Sub
+
+        ''' <summary>
         ''' Skipped when the finalizer calls it: Mono's Form then detaches from an owner that may be
         ''' disposed already, and the layout that follows fails on the finalizer thread.
         ''' </summary>
