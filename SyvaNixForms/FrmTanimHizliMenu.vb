@@ -8,7 +8,7 @@ Public Class FrmTanimHizliMenu
 
     Private Sub FrmTanimHizliMenu_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
-            grid.DataSource = Tablo("SELECT HIZADI, HIZSTKKOD FROM HIZLIMENU ORDER BY HIZADI")
+            Bagla(grid, Tablo("SELECT HIZADI, HIZSTKKOD FROM HIZLIMENU ORDER BY HIZADI"))
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

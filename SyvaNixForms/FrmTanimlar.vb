@@ -11,7 +11,9 @@ Public Class FrmTanimlar
         Try
             For Each t As KeyValuePair(Of String, String) In tablolar
                 Dim sayfa As New TabPage(t.Value) With {.Name = t.Key}
-                sayfa.Controls.Add(New DataGridView With {.Dock = DockStyle.Fill, .DataSource = Tablo("SELECT * FROM " & t.Key)})
+                Dim grid As New DataGridView With {.Dock = DockStyle.Fill}
+                Bagla(grid, Tablo("SELECT * FROM " & t.Key))
+                sayfa.Controls.Add(grid)
                 tabTanimlar.TabPages.Add(sayfa)
             Next
         Catch ex As Exception

@@ -46,12 +46,34 @@ Friend Module Veri
         Calistir(con, "INSERT INTO " & tablo & " (" & String.Join(", ", adlar) & ") VALUES (" & String.Join(", ", adlar.Select(Function(a) "@" & a)) & ")", prm.ToArray())
     End Sub
 
-    ''' <summary>Replaces every row of the table with the rows of dt (added, changed and deleted alike).</summary>
+    ''' <summary>
+    ''' Shows dt in the grid with an empty line at its end to type a new row into, and a new empty line
+    ''' once that one is typed in. The grid's own new row is off: under Mono it adds rows of its own to a
+    ''' bound table and puts typed values into the wrong rows.
+    ''' </summary>
+    Friend Sub Bagla(ByVal grid As DataGridView, ByVal dt As DataTable)
+        grid.AllowUserToAddRows = False
+        dt.Rows.Add()
+        AddHandler dt.ColumnChanged, Sub(s, e) If e.Row Is dt.Rows(dt.Rows.Count - 1) AndAlso Convert.ToString(e.ProposedValue) <> "" Then dt.Rows.Add()
+        grid.DataSource = dt
+    End Sub
+
+    ''' <summary>
+    ''' Replaces every row of the table with the rows of dt (added, changed and deleted alike), all or
+    ''' none. A row whose values are all empty is the grid's empty line, not a definition: it is left out.
+    ''' </summary>
     Friend Sub Kaydet(ByVal con As SqlConnection, ByVal tablo As String, ByVal dt As DataTable)
-        Calistir(con, "DELETE FROM " & tablo)
-        For Each satir As DataRow In dt.Rows
-            If satir.RowState <> DataRowState.Deleted Then Ekle(con, tablo, satir)
-        Next
+        Calistir(con, "BEGIN TRANSACTION")
+        Try
+            Calistir(con, "DELETE FROM " & tablo)
+            For Each satir As DataRow In dt.Rows
+                If satir.RowState <> DataRowState.Deleted AndAlso satir.ItemArray.Any(Function(v) v.ToString() <> "") Then Ekle(con, tablo, satir)
+            Next
+            Calistir(con, "COMMIT TRANSACTION")
+        Catch
+            Calistir(con, "ROLLBACK TRANSACTION")
+            Throw
+        End Try
         dt.AcceptChanges()
     End Sub
 

@@ -81,6 +81,25 @@ Public Class KasiyerGirisTests
     End Sub
 
     <Fact>
+    Public Sub KontrolunHatasiProgramiVeCihazBaglantisiniKapatmaz()
+        Dim acik As Boolean = False
+        Izle(Function(x)
+                 If TypeOf x IsNot FrmKullaniciGiris Then Return False
+                 Dim f As FrmKullaniciGiris = DirectCast(x, FrmKullaniciGiris)
+                 f.BeginInvoke(New Action(Sub() GirisYap(f, "1", "1234", 0, Sub(m)
+                                                                            AddHandler m.txtKulKod.GotFocus, Sub() Throw New InvalidOperationException("Kontrol hatası")
+                                                                            m.txtKulKod.Focus()
+                                                                            Bekle(Function() Mesajlar.Contains("Kontrol hatası"))
+                                                                            acik = m.Visible AndAlso DirectCast(f, IBridge).Connection.IsOpen
+                                                                        End Sub)))
+                 Return True
+             End Function)
+        Assert.True(ProgramiCalistir(30))
+        Assert.Contains("Kontrol hatası", Mesajlar)
+        Assert.True(acik)
+    End Sub
+
+    <Fact>
     Public Sub ExitDosyasinaBirYazilincaProgramKapanir()
         Dim dosya As String = Path.Combine(Application.StartupPath, "exit.obredex")
         Izle(Function(x)

@@ -60,13 +60,22 @@ Public Class SatisTests
                        Sub(t)
                            Dim dt As DataTable = DirectCast(t.grid.DataSource, DataTable)
                            dt.Rows.Cast(Of DataRow)().Single(Function(r) r("HIZADI").ToString() = "Eski").Delete()
-                           dt.Rows.Add("Ayran", "X2")
+                           Dim yaz = Sub(ad As String, kod As String)
+                                         t.grid.Rows(t.grid.Rows.Count - 1).Cells(0).Value = ad
+                                         t.grid.Rows(t.grid.Rows.Count - 2).Cells(1).Value = kod
+                                     End Sub
+                           yaz("Ayran", "X2")
                            t.btnKaydet.PerformClick()
+                           Assert.Empty(Mesajlar)
+                           yaz("Yeni", "X3")
+                           yaz("Ayran", "X4")
+                           t.btnKaydet.PerformClick()
+                           Assert.Contains("UNIQUE constraint failed: HIZLIMENU.HIZADI", Mesajlar.Single())
                        End Sub)
                    Ekranda(Of FrmHizliSatis)(Sub() Cagir(m, "AccordionControlElement2_Click", Nothing, EventArgs.Empty),
                        Sub(s) Assert.Contains("Ayran", s.pnlHizli.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
                End Sub)
-        Dim hizli As DataTable = Sql("OBREDEX", "SELECT HIZSTKKOD FROM HIZLIMENU WHERE HIZADI IN ('Eski', 'Ayran')")
+        Dim hizli As DataTable = Sql("OBREDEX", "SELECT HIZSTKKOD FROM HIZLIMENU WHERE HIZADI IN ('Eski', 'Ayran', 'Yeni')")
         Assert.Equal({"X2"}, hizli.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString()))
     End Sub
 
