@@ -21,7 +21,7 @@ Public Class FrmHizliSatis
     ''' <summary>Starts an empty receipt.</summary>
     Public Sub yenifis()
         satirlar.Rows.Clear()
-        lblToplam.Text = "Toplam: 0,00"
+        lblToplam.Text = "Toplam: " & 0D.ToString("N2")
     End Sub
 
     Private Function Toplam() As Decimal

@@ -47,5 +47,7 @@ Public Class Program
         AnaObredexName = If(s("AnaObredexName"), "")
         Master = If(s("Master"), "")
         OKC = If(s("OKC"), "False")
+        ParamYeniStkKart = CBool(If(s("ParamYeniStkKart"), "True"))
+        ParamYeniCarKart = CBool(If(s("ParamYeniCarKart"), "True"))
     End Sub
 End Class

@@ -200,6 +200,8 @@ Public Class FrmAnaMenu
             yeni.UserID = SyvaNixLibrary.Program.AnaSqlUser.ToString
             yeni.DataSource = SyvaNixLibrary.Program.AnaServerName.ToString
             yeni.InitialCatalog = SyvaNixLibrary.Program.SirketName.ToString
+            Dim fguncelle As New SyvaNixForms.FrmGuncelle(New Data.SqlClient.SqlConnection(yeni.ConnectionString), New Data.SqlClient.SqlConnection(SyvaNixLibrary.Program.baglan.ConnectionString), SyvaNixLibrary.Program.Master.ToString, SyvaNixLibrary.Program.AnaObredexName)
+            fguncelle.Show()
         Catch ex As Exception
 
         End Try

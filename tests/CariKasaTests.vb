@@ -49,6 +49,21 @@ Public Class CariKasaTests
     End Sub
 
     <Fact>
+    Public Sub YeniMusteriAyarKapaliykenKapali()
+        ' Mono's ConfigurationManager builds AppSettings anew from the Configuration it loaded once.
+        Dim sistem As Object = GetType(Configuration.ConfigurationManager).GetProperty("ConfigurationSystem", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
+        Dim ayar As Configuration.KeyValueConfigurationElement = DirectCast(sistem.GetType().GetProperty("Configuration", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sistem), Configuration.Configuration).AppSettings.Settings("ParamYeniCarKart")
+        Dim acik As Boolean = True
+        ayar.Value = "False"
+        Try
+            Menude(Sub(f, m) acik = m.btncarkart.Enabled)
+        Finally
+            ayar.Value = "True"
+        End Try
+        Assert.False(acik)
+    End Sub
+
+    <Fact>
     Public Sub TahsilatOdemeVeTransferKasaBakiyeleriniVerir()
         Sql("OBREDEX", "INSERT INTO KASA (KASKOD, KASADI) VALUES ('KA', 'Ana Kasa')")
         Sql("OBREDEX", "INSERT INTO KASA (KASKOD, KASADI) VALUES ('KB', 'Yedek Kasa')")

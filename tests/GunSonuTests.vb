@@ -89,11 +89,13 @@ Public Class GunSonuTests
         Dim stok As Integer = Sql("MERKEZ", "SELECT * FROM STOK").Rows.Count
         Dim cari As Integer = Sql("MERKEZ", "SELECT * FROM CARI").Rows.Count
         Menude(Sub(f, m)
-                   Ekranda(Of FrmGuncelle)(Sub() m.TileItem10.PerformItemClick(),
-                       Sub(g)
-                           g.btnGuncelle.PerformClick()
-                           Assert.Equal("STOK: " & stok & " satır" & vbCrLf & "CARI: " & cari & " satır" & vbCrLf, g.lblSonuc.Text)
-                       End Sub)
+                   For Each tetik As Action In {Sub() m.TileItem10.PerformItemClick(), Sub() Cagir(m, "AccordionControlElement20_Click", Nothing, EventArgs.Empty)}
+                       Ekranda(Of FrmGuncelle)(tetik,
+                           Sub(g)
+                               g.btnGuncelle.PerformClick()
+                               Assert.Equal("STOK: " & stok & " satır" & vbCrLf & "CARI: " & cari & " satır" & vbCrLf, g.lblSonuc.Text)
+                           End Sub)
+                   Next
                End Sub)
         Dim yerel As DataTable = Sql("OBREDEX", "SELECT STKKOD, STKFIYAT FROM STOK")
         Assert.Equal(stok, yerel.Rows.Count)

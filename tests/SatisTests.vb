@@ -37,6 +37,7 @@ Public Class SatisTests
                            Assert.Equal("Toplam: " & 12.5D.ToString("N2"), s.lblToplam.Text)
                            s.pnlOdeme.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Nakit").PerformClick()
                            Assert.Equal(0, s.grid.Rows.Count)
+                           Assert.Equal("Toplam: " & 0D.ToString("N2"), s.lblToplam.Text)
                            s.pnlOdeme.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Nakit").PerformClick()
                            Assert.Equal("Fişte Ürün Yok ...", Mesajlar(1))
                        End Sub)
