@@ -111,22 +111,18 @@ End Namespace
 
 Namespace DevExpress.XtraBars.Navigation
     Public Enum AccordionControlState
-        Normal
         Minimized
     End Enum
 
     Public Enum AccordionControlViewType
-        Standard
         HamburgerMenu
     End Enum
 
     Public Enum ElementStyle
-        Group
         Item
     End Enum
 
     Public Enum ScrollBarMode
-        [Default]
         Hidden
     End Enum
 
@@ -260,7 +256,6 @@ End Namespace
 
 Namespace DevExpress.XtraBars.Docking2010.Views.WindowsUI
     Public Enum FlyoutStyle
-        Popup
         MessageBox
     End Enum
 

@@ -4,15 +4,11 @@ Imports DevExpress.Utils
 
 Namespace DevExpress.XtraEditors
     Public Enum ImageAlignToText
-        None
         TopCenter
     End Enum
 
     Public Enum LabelAutoSizeMode
-        [Default]
         None
-        Horizontal
-        Vertical
     End Enum
 
     Public Class FormIconOptions
@@ -252,34 +248,26 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.Controls
     Public Enum BorderStyles
-        [Default]
         NoBorder
-        Simple
     End Enum
 
     Public Enum ButtonPredefines
-        Glyph
         Combo
         Delete
     End Enum
 
     Public Enum CameraMenuItemVisibility
         Auto
-        Always
-        Never
     End Enum
 
     Public Enum PictureSizeMode
         Clip
-        Stretch
         Zoom
         Squeeze
     End Enum
 
     Public Enum TextEditStyles
-        Standard
         DisableTextEditor
-        HideTextEditor
     End Enum
 
     Public Class EditorButtonImageOptions

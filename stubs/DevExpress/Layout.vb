@@ -4,7 +4,6 @@ Imports DevExpress.Utils
 
 Namespace DevExpress.XtraLayout
     Public Enum SizeConstraintsType
-        [Default]
         Custom
     End Enum
 

@@ -3,13 +3,11 @@ Imports DevExpress.Utils
 
 Namespace DevExpress.XtraEditors
     Public Enum TileItemContentAlignment
-        [Default]
         MiddleCenter
         BottomCenter
     End Enum
 
     Public Enum TileItemSize
-        [Default]
         Medium
         Wide
     End Enum

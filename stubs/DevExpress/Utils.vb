@@ -9,15 +9,11 @@ Namespace DevExpress.Utils
     End Enum
 
     Public Enum GroupStyle
-        [Default]
         Title
     End Enum
 
     Public Enum HorzAlignment
-        [Default]
-        Near
         Center
-        Far
     End Enum
 
     Public Enum ToolTipAnchor

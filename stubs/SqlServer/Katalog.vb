@@ -1,5 +1,5 @@
 ' Part of the SQL Server stand-in: a catalog is one SQLite file; the T-SQL the program sends is
-' rewritten where SQLite differs (TOP n, WITH(NOLOCK), catalog..table, GETDATE, ISNULL).
+' rewritten where SQLite differs (TOP n, WITH(NOLOCK), catalog..table, ISNULL).
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports Microsoft.Data.Sqlite
@@ -44,11 +44,10 @@ Class Katalog
     ''' <summary>T-SQL to SQLite. Another catalog named as catalog..table is attached under its name.</summary>
     Public Function Cevir(ByVal sql As String) As String
         sql = Regex.Replace(sql, "\bWITH\s*\(\s*NOLOCK\s*\)", "", RegexOptions.IgnoreCase)
-        sql = Regex.Replace(sql, "\bGETDATE\(\)", "strftime('%Y-%m-%d %H:%M:%f','now','localtime')", RegexOptions.IgnoreCase)
         sql = Regex.Replace(sql, "\bISNULL\(", "IFNULL(", RegexOptions.IgnoreCase)
-        sql = Regex.Replace(sql, "\[?(\w+)\]?\.\.", Function(m) Katalogu(m.Groups(1).Value))
-        Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+(DISTINCT\s+)?TOP\s*\(?(\d+)\)?", RegexOptions.IgnoreCase)
-        If top.Success Then sql = "SELECT " & top.Groups(1).Value & sql.Substring(top.Length).TrimEnd().TrimEnd(";"c) & " LIMIT " & top.Groups(2).Value
+        sql = Regex.Replace(sql, "(\w+)\.\.", Function(m) Katalogu(m.Groups(1).Value))
+        Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+TOP\s+(\d+)", RegexOptions.IgnoreCase)
+        If top.Success Then sql = "SELECT " & sql.Substring(top.Length) & " LIMIT " & top.Groups(1).Value
         Return sql
     End Function
 

@@ -12,7 +12,7 @@ Module Tds
         Dim tip As Byte = v(pos)
         pos += 1
         Select Case tip
-            Case &H26, &H68, &H6D, &H6E, &H6F, &H24 ' INTN BITN FLTN MONEYN DATETIMN GUID
+            Case &H26, &H68, &H6F ' INTN BITN DATETIMN
                 Dim n As Integer = v(pos + 1)
                 pos += 2
                 If n = 0 Then Return Nothing
@@ -22,12 +22,7 @@ Module Tds
                     Case &H26
                         Return If(n = 1, CLng(v(p)), If(n = 2, BitConverter.ToInt16(v, p), If(n = 4, BitConverter.ToInt32(v, p), BitConverter.ToInt64(v, p))))
                     Case &H68 : Return v(p) <> 0
-                    Case &H6D : Return If(n = 4, CDbl(BitConverter.ToSingle(v, p)), BitConverter.ToDouble(v, p))
-                    Case &H6E : Return If(n = 4, BitConverter.ToInt32(v, p), (CLng(BitConverter.ToInt32(v, p)) << 32) + BitConverter.ToUInt32(v, p + 4)) / 10000D
-                    Case &H6F
-                        If n = 4 Then Return Taban.AddDays(BitConverter.ToUInt16(v, p)).AddMinutes(BitConverter.ToUInt16(v, p + 2))
-                        Return Taban.AddDays(BitConverter.ToInt32(v, p)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(v, p + 4) / 0.3))
-                    Case Else : Return New Guid(v.Skip(p).Take(16).ToArray()).ToString()
+                    Case Else : Return Taban.AddDays(BitConverter.ToInt32(v, p)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(v, p + 4) / 0.3))
                 End Select
             Case &H6A, &H6C ' DECIMALN NUMERICN
                 Dim olcek As Byte = v(pos + 2)
@@ -39,62 +34,15 @@ Module Tds
                 Dim d As New Decimal(BitConverter.ToInt32(m, 0), BitConverter.ToInt32(m, 4), BitConverter.ToInt32(m, 8), v(pos) = 0, olcek)
                 pos += n
                 Return d
-            Case &H28, &H2A ' DATEN DATETIME2N
-                Dim olcek As Integer = If(tip = &H2A, v(pos), 0)
-                If tip = &H2A Then pos += 1
-                Dim n As Integer = v(pos)
-                pos += 1
-                If n = 0 Then Return Nothing
-                Dim zaman As Long = 0
-                For i As Integer = n - 4 To 0 Step -1
-                    zaman = zaman * 256 + v(pos + i)
-                Next
-                Dim gun As Integer = v(pos + n - 3) Or CInt(v(pos + n - 2)) << 8 Or CInt(v(pos + n - 1)) << 16
-                pos += n
-                Return New Date(1, 1, 1).AddDays(gun).AddTicks(zaman * CLng(10 ^ (7 - olcek)))
-            Case &HE7, &HEF, &HA7, &HAF, &HA5, &HAD ' NVARCHAR NCHAR VARCHAR CHAR VARBINARY BINARY
-                Dim enbuyuk As Integer = BitConverter.ToUInt16(v, pos)
-                pos += If(tip = &HA5 OrElse tip = &HAD, 2, 7)
-                Dim b As Byte()
-                If enbuyuk = &HFFFF Then
-                    b = Plp(v, pos)
-                Else
-                    Dim n As Integer = BitConverter.ToUInt16(v, pos)
-                    pos += 2
-                    If n = &HFFFF Then Return Nothing
-                    b = v.Skip(pos).Take(n).ToArray()
-                    pos += n
-                End If
-                If b Is Nothing OrElse tip = &HA5 OrElse tip = &HAD Then Return b
-                Return If(tip = &HE7 OrElse tip = &HEF, Encoding.Unicode, Encoding.Latin1).GetString(b)
-            Case &H63, &H23 ' NTEXT TEXT
+            Case &HE7 ' NVARCHAR
+                Dim n As Integer = BitConverter.ToUInt16(v, pos + 7)
                 pos += 9
-                Dim ptr As Integer = v(pos)
-                pos += 1
-                If ptr = 0 Then Return Nothing
-                pos += ptr + 8
-                Dim n As Integer = BitConverter.ToInt32(v, pos)
-                pos += 4
-                Dim s As String = If(tip = &H63, Encoding.Unicode, Encoding.Latin1).GetString(v, pos, n)
+                If n = &HFFFF Then Return Nothing
+                Dim s As String = Encoding.Unicode.GetString(v, pos, n)
                 pos += n
                 Return s
         End Select
         Throw New NotSupportedException("Desteklenmeyen TDS türü: " & tip)
-    End Function
-
-    ''' <summary>A partially length-prefixed value: total length, then chunks up to a zero chunk.</summary>
-    Private Function Plp(ByVal v As Byte(), ByRef pos As Integer) As Byte()
-        Dim toplam As ULong = BitConverter.ToUInt64(v, pos)
-        pos += 8
-        If toplam = ULong.MaxValue Then Return Nothing
-        Dim ms As New MemoryStream
-        Do
-            Dim n As Integer = BitConverter.ToInt32(v, pos)
-            pos += 4
-            If n = 0 Then Return ms.ToArray()
-            ms.Write(v, pos, n)
-            pos += n
-        Loop
     End Function
 
     ''' <summary>COLMETADATA and ROW tokens, each column typed from its declared SQLite type.</summary>
