@@ -36,11 +36,11 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As AppearanceObject
 
         ''' <summary>
-        ''' A form shown (not as a dialog) while a modal form is active is owned by it: an X window manager
+        ''' A form shown (not as a dialog) while a modal form is open is owned by it: an X window manager
         ''' otherwise keeps the modal form, whose own owner is hidden, in front of it. Windows shows it in front.
         ''' </summary>
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-            If Not Modal AndAlso MdiParent Is Nothing AndAlso ActiveForm IsNot Nothing AndAlso ActiveForm.Modal Then Owner = ActiveForm
+            If Not Modal AndAlso MdiParent Is Nothing Then Owner = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
             MyBase.OnLoad(e)
         End Sub
 
