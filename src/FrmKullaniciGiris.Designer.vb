@@ -525,7 +525,7 @@ Partial Class FrmKullaniciGiris
         'txtsifre
         '
         Me.txtsifre.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtsifre.EditValue = "1234"
+        Me.txtsifre.EditValue = ""
         Me.txtsifre.EnterMoveNextControl = True
         Me.txtsifre.Location = New System.Drawing.Point(338, 220)
         Me.txtsifre.Name = "txtsifre"

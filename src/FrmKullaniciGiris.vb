@@ -73,6 +73,7 @@ Public Class FrmKullaniciGiris
                 btnconnect.Visible = False
             End If
         Catch ex As Exception
+            If Connection IsNot Nothing Then Connection.Close()
             Connection = Nothing
             Msg.Mesaj("İŞLEM BAŞARISIZ: " & msgPrefix & ex.Message, True)
         End Try
@@ -332,6 +333,7 @@ Public Class FrmKullaniciGiris
             End If
             Dim kod As Integer = CType((txtkasano.Text), Integer)
             Dim sifre As String = txtsifre.Text
+            Dim baglanti As SqlClient.SqlConnection = Nothing
 
             Try
 
@@ -352,7 +354,7 @@ Public Class FrmKullaniciGiris
                 Program.KULADI = "MEHMET KAYA"
                 Program.KULSEVNO = 1
                 Program.baglan.ConnectionString = "Data Source=" & Program.ServerName & ";Initial Catalog=" & Program.ObredexName & ";Integrated Security=False;Persist Security Info=True;User ID=" & Program.SqlUser & ";MultipleActiveResultSets=True;Password=" & Program.SqlPassword & ";TrustServerCertificate=True"
-                Dim baglanti As New SqlClient.SqlConnection(Program.baglan.ConnectionString)
+                baglanti = New SqlClient.SqlConnection(Program.baglan.ConnectionString)
                 If baglanti.State = ConnectionState.Open Then baglanti.Close()
                 baglanti.Open()
                 Dim sorgu As New SqlClient.SqlCommand()
@@ -402,6 +404,7 @@ Public Class FrmKullaniciGiris
                 Close()
 
             Catch ex As Exception
+                If baglanti IsNot Nothing Then baglanti.Close()
                 Try
                     DevExpress.XtraSplashScreen.SplashScreenManager.CloseForm()
                 Catch ex4 As Exception

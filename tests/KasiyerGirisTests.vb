@@ -41,6 +41,7 @@ Public Class KasiyerGirisTests
         Assert.True(Bekle(Function() yeni.txtsifre.Focused))
         Assert.Equal("1", yeni.txtkasano.Text)
         Assert.Equal("MERKEZ", yeni.txtisyeri.Text)
+        Assert.Equal("", yeni.txtsifre.Text)
     End Sub
 
     <Fact>
