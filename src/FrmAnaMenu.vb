@@ -11,6 +11,7 @@ Public Class FrmAnaMenu
     Dim Msg As New ObredexCommon.Obredex.Editors.Messages(ObredexCommon.Islemler.ApplicationName)
     Dim bridge As SyvaNixLibrary.IBridge
     Dim zAlindi As Boolean = False
+    Dim vx675Bildirildi As Boolean = False
 
     Public Sub New(ByVal fbridge As SyvaNixLibrary.IBridge)
         Me.InitializeComponent()
@@ -226,7 +227,9 @@ Public Class FrmAnaMenu
             ' check below run.
             Try
                 If bridge.Printer IsNot Nothing Then
-                    If bridge.Printer.IsVx675 = True Then
+                    If bridge.Printer.IsVx675 = True AndAlso vx675Bildirildi = False Then
+                        ' Shown once, not on every tick.
+                        vx675Bildirildi = True
                         Msg.Mesaj("Aktif", False)
                     End If
                 End If
@@ -270,6 +273,9 @@ Public Class FrmAnaMenu
     End Sub
     Private Sub Btnokcconnect_Click(sender As Object, e As EventArgs) Handles btnokcconnect.Click
         Try
+            ' With no connection object (pairing failed or the link was closed at login), a new
+            ' link to the ÖKC address is made.
+            If bridge.Connection Is Nothing Then bridge.Connection = New SyvaNixLibrary.TCPConnection(SyvaNixLibrary.Program.ParamIp, CInt(SyvaNixLibrary.Program.ParamPort))
             bridge.Connection.Open()
             ' Open can return without connecting, so IsOpen is checked rather than relying on an
             ' exception.
@@ -278,7 +284,8 @@ Public Class FrmAnaMenu
                 Msg.Mesaj("Ödeme Kaydedici Cihaz İle Bağlantı Sağlanılamadı." & vbNewLine & "Lütfen Bağlantınızı Kontrol Ediniz ...", True)
             Else
                 ' btnOkcBilgi stays visible until the next tick, which hides both buttons once the
-                ' link is open.
+                ' link is open. The paired printer is handed the new socket.
+                If bridge.Printer IsNot Nothing Then bridge.Printer.SetCommObject(bridge.Connection.ToObject())
                 Timer1.Start()
                 btnokcconnect.Visible = False
             End If

@@ -102,6 +102,17 @@ Public Class OkcTests
         Assert.True(f.Connection.IsOpen)
         Assert.True(m.Timer1.Enabled)
         Assert.True(Bekle(Function() Not m.btnOkcBilgi.Visible))
+        Cagir(m, "AccordionControlElement25_Click", Nothing, EventArgs.Empty)
+        Assert.Contains("Z RAPORU ALINDI", OkcLog(f))
+        SyvaNixLibrary.Program.OKC = "True"
+        Cagir(f, "Btnconnect_Click", f.btnconnect, EventArgs.Empty)
+        Assert.Null(f.Connection)
+        Cagir(m, "Timer1_Tick", m.Timer1, EventArgs.Empty)
+        m.btnokcconnect.PerformClick()
+        Assert.True(f.Connection.IsOpen)
+        Cagir(m, "AccordionControlElement25_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(3, OkcLog(f).Split({"Z RAPORU ALINDI"}, StringSplitOptions.None).Length)
+        Assert.Equal(1, Mesajlar.Count)
     End Sub
 
     <Fact>
