@@ -197,11 +197,11 @@ Public Class FrmAnaMenu
     Private Sub AccordionControlElement20_Click(sender As Object, e As EventArgs) Handles AccordionControlElement20.Click
         Try
             Dim yeni As New Data.SqlClient.SqlConnectionStringBuilder(SyvaNixLibrary.Program.baglan.ConnectionString)
-            yeni.Password = SyvaNixLibrary.Program.AnaSqlPassword.ToString
-            yeni.UserID = SyvaNixLibrary.Program.AnaSqlUser.ToString
-            yeni.DataSource = SyvaNixLibrary.Program.AnaServerName.ToString
-            yeni.InitialCatalog = SyvaNixLibrary.Program.SirketName.ToString
-            Dim fguncelle As New SyvaNixForms.FrmGuncelle(New Data.SqlClient.SqlConnection(yeni.ConnectionString), New Data.SqlClient.SqlConnection(SyvaNixLibrary.Program.baglan.ConnectionString), SyvaNixLibrary.Program.Master.ToString, SyvaNixLibrary.Program.AnaObredexName)
+            yeni.Password = SyvaNixLibrary.Program.AnaSqlPassword
+            yeni.UserID = SyvaNixLibrary.Program.AnaSqlUser
+            yeni.DataSource = SyvaNixLibrary.Program.AnaServerName
+            yeni.InitialCatalog = SyvaNixLibrary.Program.SirketName
+            Dim fguncelle As New SyvaNixForms.FrmGuncelle(New Data.SqlClient.SqlConnection(yeni.ConnectionString), New Data.SqlClient.SqlConnection(SyvaNixLibrary.Program.baglan.ConnectionString), SyvaNixLibrary.Program.Master, SyvaNixLibrary.Program.AnaObredexName)
             fguncelle.Show()
         Catch ex As Exception
 
@@ -471,13 +471,13 @@ Public Class FrmAnaMenu
                 ' con points at the main server with its own credentials and the SirketName
                 ' catalog. con2 keeps the application's current connection string.
                 Dim yeni As New Data.SqlClient.SqlConnectionStringBuilder(SyvaNixLibrary.Program.baglan.ConnectionString)
-                yeni.Password = SyvaNixLibrary.Program.AnaSqlPassword.ToString
-                yeni.UserID = SyvaNixLibrary.Program.AnaSqlUser.ToString
-                yeni.DataSource = SyvaNixLibrary.Program.AnaServerName.ToString
-                yeni.InitialCatalog = SyvaNixLibrary.Program.SirketName.ToString
+                yeni.Password = SyvaNixLibrary.Program.AnaSqlPassword
+                yeni.UserID = SyvaNixLibrary.Program.AnaSqlUser
+                yeni.DataSource = SyvaNixLibrary.Program.AnaServerName
+                yeni.InitialCatalog = SyvaNixLibrary.Program.SirketName
                 Dim con As Data.SqlClient.SqlConnection = New Data.SqlClient.SqlConnection(yeni.ConnectionString)
                 Dim con2 As Data.SqlClient.SqlConnection = New Data.SqlClient.SqlConnection(SyvaNixLibrary.Program.baglan.ConnectionString)
-                Dim fguncelle As New SyvaNixForms.FrmGuncelle(con, con2, SyvaNixLibrary.Program.Master.ToString, SyvaNixLibrary.Program.AnaObredexName)
+                Dim fguncelle As New SyvaNixForms.FrmGuncelle(con, con2, SyvaNixLibrary.Program.Master, SyvaNixLibrary.Program.AnaObredexName)
                 fguncelle.Show()
             End If
         Catch ex As Exception

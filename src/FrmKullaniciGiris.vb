@@ -265,7 +265,7 @@ Public Class FrmKullaniciGiris
         Catch
             info.SerialNum = "ABCD1234"
         End Try
-        txtserialnumber.Caption = info.SerialNum.ToString().Trim()
+        txtserialnumber.Caption = info.SerialNum.Trim()
         If conn.IsOpen Then
             If isMatchedBefore Then
                 printerk.SetCommObject(conn.ToObject())
@@ -378,21 +378,21 @@ Public Class FrmKullaniciGiris
                     Msg.Mesaj("Kullanıcı Adı veya Şifre Hatalı ...", True)
                     Return
                 End If
-                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath.ToString() & "\temp") Then
+                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\temp") Then
                 Else
-                    My.Computer.FileSystem.CreateDirectory(Application.StartupPath.ToString() & "\temp")
+                    My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\temp")
                 End If
-                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath.ToString() & "\users") Then
+                If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\users") Then
                 Else
-                    My.Computer.FileSystem.CreateDirectory(Application.StartupPath.ToString() & "\users")
+                    My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\users")
                 End If
 
-                If My.Computer.FileSystem.FileExists(Application.StartupPath.ToString() & "\users\" & My.Computer.Name.ToString.Trim & ".txt") Then
-                    Kill(Application.StartupPath.ToString() & "\users\" & My.Computer.Name.ToString.Trim & ".txt")
+                If My.Computer.FileSystem.FileExists(Application.StartupPath & "\users\" & My.Computer.Name.Trim & ".txt") Then
+                    Kill(Application.StartupPath & "\users\" & My.Computer.Name.Trim & ".txt")
                 End If
 
                 Try
-                    System.IO.File.WriteAllText(Application.StartupPath.ToString() & "\users\" & My.Computer.Name.ToString.Trim & ".txt", txtkasano.Text.Trim & vbCrLf & txtisyeri.Text.Trim & vbCrLf & If(txtPortList.SelectedItem Is Nothing, "", txtPortList.SelectedItem.ToString()) & vbCrLf & True, System.Text.Encoding.Default)
+                    System.IO.File.WriteAllText(Application.StartupPath & "\users\" & My.Computer.Name.Trim & ".txt", txtkasano.Text.Trim & vbCrLf & txtisyeri.Text.Trim & vbCrLf & If(txtPortList.SelectedItem Is Nothing, "", txtPortList.SelectedItem.ToString()) & vbCrLf & True, System.Text.Encoding.Default)
                 Catch ex As Exception
 
                 End Try
@@ -501,7 +501,7 @@ Public Class FrmKullaniciGiris
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Try
-            Dim dosyayolu As String = System.IO.File.ReadAllText(Application.StartupPath.ToString() & "\exit.obredex", System.Text.Encoding.Default)
+            Dim dosyayolu As String = System.IO.File.ReadAllText(Application.StartupPath & "\exit.obredex", System.Text.Encoding.Default)
             If dosyayolu = "1" Then
                 Me.Close()
             End If
@@ -512,16 +512,16 @@ Public Class FrmKullaniciGiris
 
     Private Sub Test_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
-            If My.Computer.FileSystem.DirectoryExists(Application.StartupPath.ToString() & "\users") Then
+            If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\users") Then
             Else
-                My.Computer.FileSystem.CreateDirectory(Application.StartupPath.ToString() & "\users")
+                My.Computer.FileSystem.CreateDirectory(Application.StartupPath & "\users")
             End If
-            If My.Computer.FileSystem.FileExists(Application.StartupPath.ToString() & "\users\" & My.Computer.Name.ToString.Trim & ".txt") Then
+            If My.Computer.FileSystem.FileExists(Application.StartupPath & "\users\" & My.Computer.Name.Trim & ".txt") Then
                 Dim deger As New DevExpress.XtraEditors.MemoEdit
-                deger.Text = System.IO.File.ReadAllText(Application.StartupPath.ToString() & "\users\" & My.Computer.Name.ToString.Trim & ".txt", System.Text.Encoding.Default)
-                txtkasano.Text = deger.Lines(0).ToString.Trim
-                txtisyeri.Text = deger.Lines(1).ToString.Trim
-                txtPortList.Text = deger.Lines(2).ToString.Trim
+                deger.Text = System.IO.File.ReadAllText(Application.StartupPath & "\users\" & My.Computer.Name.Trim & ".txt", System.Text.Encoding.Default)
+                txtkasano.Text = deger.Lines(0).Trim
+                txtisyeri.Text = deger.Lines(1).Trim
+                txtPortList.Text = deger.Lines(2).Trim
                 txtsifre.Focus()
             Else
                 txtisyeri.SelectedIndex = -1
@@ -609,9 +609,9 @@ Public Class FrmKullaniciGiris
             okcconnect()
             Dim baglanti As New SqlClient.SqlConnection("Data Source=" & Program.ServerName & ";Initial Catalog=" & Program.ObredexName & ";Integrated Security=False;Persist Security Info=True;User ID=" & Program.SqlUser & ";MultipleActiveResultSets=True;Password=" & Program.SqlPassword & ";TrustServerCertificate=True")
             Try
-                If My.Computer.FileSystem.FileExists(Application.StartupPath.ToString() & "\exit.obredex") Then
+                If My.Computer.FileSystem.FileExists(Application.StartupPath & "\exit.obredex") Then
                 Else
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath.ToString() & "\exit.obredex", "0", True)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\exit.obredex", "0", True)
                 End If
                 Me.Text = "Obredex Tech Yazar Kasa Pos Satış - V." & My.Application.Info.Version.ToString().Trim() & " .Net Framework 4.8"
 
