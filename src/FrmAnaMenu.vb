@@ -348,14 +348,11 @@ Public Class FrmAnaMenu
     End Sub
 
     Private Sub AccordionControlElement25_Click(sender As Object, e As EventArgs) Handles AccordionControlElement25.Click
-        Dim target As Integer = GetPrintTarget()
-
-        Dim talrerio As SyvaNixLibrary.CPResponse = Nothing
-        Dim RaporAL = True
+        Dim cevap As SyvaNixLibrary.CPResponse = Nothing
         Try
             ' Unlike the other handlers, a failure here is reported to the user with the exception
             ' text.
-            talrerio = New SyvaNixLibrary.CPResponse(bridge.Printer.PrintZReport(GetPrintTarget()))
+            cevap = New SyvaNixLibrary.CPResponse(bridge.Printer.PrintZReport(GetPrintTarget()))
         Catch ex As Exception
             Msg.Mesaj("İŞLEM BAŞARISIZ: " & ex.Message, True)
         End Try
@@ -489,8 +486,8 @@ Public Class FrmAnaMenu
     Private Sub TileItem6_ItemClick(sender As Object, e As DevExpress.XtraEditors.TileItemEventArgs) Handles TileItem6.ItemClick
         Try
             ' Opens the same FrmGunSonu as the Kasa Teslim Fişi accordion item.
-            Dim fgunles As New SyvaNixForms.FrmGunSonu(bridge)
-            fgunles.ShowDialog()
+            Dim fgunsonu As New SyvaNixForms.FrmGunSonu(bridge)
+            fgunsonu.ShowDialog()
         Catch ex As Exception
 
         End Try

@@ -159,7 +159,7 @@ Public Class FrmKullaniciGiris
                         If parts.Length = 5 Then
                             Dim cmd As String = parts(0)
                             Dim cmdCode As String = parts(1)
-                            Dim ficalStatus As String = parts(2)
+                            Dim fiscalStatus As String = parts(2)
                             Dim fpuReturnCode As String = parts(3)
                             Dim fpuFiscalinstructionsstatus As String = parts(4)
                             If cmd <> "NULL" Then
@@ -180,7 +180,7 @@ Public Class FrmKullaniciGiris
                                 Me.txtLog.AppendText("  " & "FPU DURUM".PadRight(12, " "c) & ":")
 
                                 Me.txtLog.SelectionColor = Color.LightSkyBlue
-                                Me.txtLog.AppendText(ficalStatus & vbTab & System.Environment.NewLine)
+                                Me.txtLog.AppendText(fiscalStatus & vbTab & System.Environment.NewLine)
                             End If
 
                             Me.txtLog.SelectionColor = Color.White
@@ -189,7 +189,7 @@ Public Class FrmKullaniciGiris
 
                             If fpuReturnCode <> "0" Then
                                 c = Color.Red
-                                If ficalStatus = "SERVICE GEREKLİ" AndAlso fpuReturnCode <> "3" Then
+                                If fiscalStatus = "SERVICE GEREKLİ" AndAlso fpuReturnCode <> "3" Then
                                     c = Color.Yellow
                                 End If
                             End If
@@ -399,8 +399,8 @@ Public Class FrmKullaniciGiris
                 Hide()
 
                 Program.touchmode = 0
-                Dim arsuf As New FrmAnaMenu(Me)
-                arsuf.ShowDialog()
+                Dim fanamenu As New FrmAnaMenu(Me)
+                fanamenu.ShowDialog()
                 Close()
 
             Catch ex As Exception
@@ -501,8 +501,8 @@ Public Class FrmKullaniciGiris
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Try
-            Dim dosyayolu As String = System.IO.File.ReadAllText(Application.StartupPath & "\exit.obredex", System.Text.Encoding.Default)
-            If dosyayolu = "1" Then
+            Dim cikis As String = System.IO.File.ReadAllText(Application.StartupPath & "\exit.obredex", System.Text.Encoding.Default)
+            If cikis = "1" Then
                 Me.Close()
             End If
         Catch ex As Exception
@@ -510,7 +510,7 @@ Public Class FrmKullaniciGiris
         End Try
     End Sub
 
-    Private Sub Test_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub FrmKullaniciGiris_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             If My.Computer.FileSystem.DirectoryExists(Application.StartupPath & "\users") Then
             Else
@@ -623,8 +623,8 @@ Public Class FrmKullaniciGiris
                 Dim da As New SqlClient.SqlDataAdapter(sorgu)
                 da.Fill(Program.ParamTblDepo)
                 If baglanti.State = ConnectionState.Open Then baglanti.Close()
-                Dim totalrowsbakiye As Integer = Program.ParamTblDepo.Rows.Count - 1
-                For sayac As Integer = 0 To totalrowsbakiye
+                Dim sonsatir As Integer = Program.ParamTblDepo.Rows.Count - 1
+                For sayac As Integer = 0 To sonsatir
                     txtisyeri.Properties.Items.Add(Program.ParamTblDepo.Rows(sayac)("DEPKOD").ToString.Trim)
                 Next
             Catch ex As Exception
