@@ -64,7 +64,7 @@ Public Class FrmAnaMenu
     End Sub
 
 
-    Private Sub AccordionControlElement5_Click(sender As Object, e As EventArgs) Handles btncarkart.Click
+    Private Sub Btncarkart_Click(sender As Object, e As EventArgs) Handles btncarkart.Click
         Try
             Dim frm As New SyvaNixForms.FrmCarKart
             ' With MdiParent set, DocumentManager1 shows the form as a tab of TabbedView1.
@@ -178,7 +178,7 @@ Public Class FrmAnaMenu
         End Try
     End Sub
 
-    Private Sub AccordionControlElement3_Click(sender As Object, e As EventArgs) Handles btnstkkart.Click
+    Private Sub Btnstkkart_Click(sender As Object, e As EventArgs) Handles btnstkkart.Click
         Try
         Catch ex As Exception
 
@@ -208,10 +208,10 @@ Public Class FrmAnaMenu
         End Try
     End Sub
 
-    Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles btnOkcBilgi.Click
+    Private Sub BtnOkcBilgi_Click(sender As Object, e As EventArgs) Handles btnOkcBilgi.Click
         Try
-            Dim ff As New SyvaNixForms.FrmOkcBilgileri(bridge)
-            ff.ShowDialog()
+            Dim fokcbilgileri As New SyvaNixForms.FrmOkcBilgileri(bridge)
+            fokcbilgileri.ShowDialog()
         Catch ex As Exception
 
         End Try
@@ -306,7 +306,7 @@ Public Class FrmAnaMenu
         End Try
     End Sub
 
-    Private Sub AccordionControlElement3_Click_1(sender As Object, e As EventArgs) Handles AccordionControlElement3.Click
+    Private Sub AccordionControlElement3_Click(sender As Object, e As EventArgs) Handles AccordionControlElement3.Click
         Try
             ' Cash collection, payment and transfer share FrmKasaHar. Only the KasaIslTip passed
             ' in differs, and yenikasahareket runs before the dialog is shown.
@@ -318,7 +318,7 @@ Public Class FrmAnaMenu
         End Try
     End Sub
 
-    Private Sub AccordionControlElement5_Click_1(sender As Object, e As EventArgs) Handles AccordionControlElement5.Click
+    Private Sub AccordionControlElement5_Click(sender As Object, e As EventArgs) Handles AccordionControlElement5.Click
         Try
             Dim frm As New SyvaNixForms.FrmKasaHar(SyvaNixForms.FrmKasaHar.KasaIslTip.KODEME)
             frm.yenikasahareket()
@@ -370,7 +370,7 @@ Public Class FrmAnaMenu
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         Try
-            Dim ck As New SyvaNixLibrary.CPResponse(bridge.Printer.OpenDrawer())
+            Dim cevap As New SyvaNixLibrary.CPResponse(bridge.Printer.OpenDrawer())
         Catch ex As Exception
 
         End Try

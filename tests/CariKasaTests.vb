@@ -29,7 +29,7 @@ Public Class CariKasaTests
     <Fact>
     Public Sub YeniMusteriKaydedilirVeListedeGorunur()
         Menude(Sub(f, m)
-                   Pencerede(Of FrmCarKart)(m, "AccordionControlElement5_Click",
+                   Pencerede(Of FrmCarKart)(m, "Btncarkart_Click",
                        Sub(c)
                            c.txtAdi.Text = "Kodsuz"
                            c.btnKaydet.PerformClick()
@@ -70,14 +70,14 @@ Public Class CariKasaTests
         Sql("OBREDEX", "INSERT INTO CARI (CARKOD, CARADI) VALUES ('KC1', 'Kasa Müşterisi')")
         Sql("OBREDEX", "INSERT INTO KASAHAR (KHRTARIH, KHRTIP, KHRKASKOD, KHRTUTAR) VALUES (@tarih, 'KTAHSIL', 'KB', 1)", "@tarih", Today.AddYears(-5))
         Menude(Sub(f, m)
-                   Ekranda(Of FrmKasaHar)(Sub() Cagir(m, "AccordionControlElement3_Click_1", Nothing, EventArgs.Empty),
+                   Ekranda(Of FrmKasaHar)(Sub() Cagir(m, "AccordionControlElement3_Click", Nothing, EventArgs.Empty),
                        Sub(h)
                            h.cmbKasa.EditValue = "KA"
                            h.btnKaydet.PerformClick()
                            Assert.Equal("Lütfen Tutar Giriniz ...", Mesajlar.Single())
                        End Sub)
-                   Hareket(m, "AccordionControlElement3_Click_1", "KA", "KC1", "100")
-                   Hareket(m, "AccordionControlElement5_Click_1", "KA", "KC1", "30")
+                   Hareket(m, "AccordionControlElement3_Click", "KA", "KC1", "100")
+                   Hareket(m, "AccordionControlElement5_Click", "KA", "KC1", "30")
                    Hareket(m, "AccordionControlElement21_Click", "KA", "KB", "20")
                    Pencerede(Of FrmKasaList)(m, "AccordionControlElement11_Click",
                        Sub(l) Assert.Equal({"KA=50", "KB=21"}, l.grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells(0).Value.ToString().StartsWith("K")).Select(Function(r) CStr(r.Cells(0).Value & "=" & CDec(r.Cells(2).Value)))))

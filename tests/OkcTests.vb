@@ -126,7 +126,7 @@ Public Class OkcTests
                  x.Close()
                  Return True
              End Function)
-        Cagir(m, "SimpleButton1_Click", m.btnOkcBilgi, EventArgs.Empty)
+        Cagir(m, "BtnOkcBilgi_Click", m.btnOkcBilgi, EventArgs.Empty)
         Assert.Equal({"Mali No: FT40020499", "Adres: 127.0.0.1:4444", "Bağlantı: Açık", "Son Komut: ESLEME|1|HAZIR|0|EŞLEME YAPILDI"}, bilgiler)
     End Sub
 
