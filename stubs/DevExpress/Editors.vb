@@ -41,7 +41,24 @@ Namespace DevExpress.XtraEditors
         ''' </summary>
         Protected Overrides Sub OnLoad(ByVal e As EventArgs)
             If Not Modal AndAlso MdiParent Is Nothing Then Owner = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+            If Owner IsNot Nothing AndAlso Baglam IsNot Nothing Then AddHandler Application.Idle, AddressOf BaglamVer
             MyBase.OnLoad(e)
+        End Sub
+
+        ''' <summary>
+        ''' Mono's Application.RunLoop, ending a nested modal loop (a message box, a dialog), sets the internal
+        ''' context of the last form it enables again to Nothing, and its X11 driver hands the activation of any
+        ''' form whose context equals that of the open modal form to the modal form. A form shown with Show has
+        ''' none, so once the modal form's is cleared it could take no keys: it keeps one of its own while open.
+        ''' </summary>
+        Private Shared ReadOnly Baglam As Reflection.FieldInfo = GetType(Form).GetField("context", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
+        Private Sub BaglamVer(ByVal sender As Object, ByVal e As EventArgs)
+            If IsDisposed Then
+                RemoveHandler Application.Idle, AddressOf BaglamVer
+            ElseIf Baglam.GetValue(Me) Is Nothing Then
+                Baglam.SetValue(Me, New ApplicationContext())
+            End If
         End Sub
 
         ''' <summary>
