@@ -103,13 +103,33 @@ Public Class KasiyerGirisTests
     <Fact>
     Public Sub ExitDosyasinaBirYazilincaProgramKapanir()
         Dim dosya As String = Path.Combine(Application.StartupPath, "exit.obredex")
-        Izle(Function(x)
-                 If TypeOf x IsNot FrmKullaniciGiris Then Return False
-                 File.WriteAllText(dosya, "1")
-                 Return True
-             End Function)
         Try
-            Assert.True(ProgramiCalistir(10))
+            ' At the login screen, then with the main menu open over the hidden login: no exit question.
+            For Each ekran As Type In {GetType(FrmKullaniciGiris), GetType(FrmAnaMenu)}
+                Dim soru As Boolean = False
+                Izle(Function(x)
+                         If x.Text = "OBREDEX Tech Hızlı Satış" Then
+                             soru = True
+                             Bas(x, "&Tamam")
+                         ElseIf x.GetType() Is ekran Then
+                             File.WriteAllText(dosya, "1")
+                         ElseIf TypeOf x Is FrmKullaniciGiris Then
+                             Dim f As FrmKullaniciGiris = DirectCast(x, FrmKullaniciGiris)
+                             f.BeginInvoke(New Action(Sub()
+                                                          f.txtkasano.Text = "1"
+                                                          f.txtsifre.Text = "1234"
+                                                          f.txtisyeri.SelectedIndex = 0
+                                                          f.SimpleButton17.PerformClick()
+                                                      End Sub))
+                         Else
+                             Return False
+                         End If
+                         Return True
+                     End Function)
+                Assert.True(ProgramiCalistir(10), ekran.Name)
+                Assert.False(soru, ekran.Name)
+                Temizle()
+            Next
         Finally
             File.WriteAllText(dosya, "0")
         End Try

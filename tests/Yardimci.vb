@@ -100,10 +100,12 @@ Public Module Yardimci
     Public Function ProgramiCalistir(ByVal seconds As Integer) As Boolean
         Dim bitti As Boolean = True
         Dim bekci As New Timer With {.Interval = seconds * 1000}
+        ' Ends the open dialogs before the program: under Mono one quit message ends only the innermost loop.
         AddHandler bekci.Tick, Sub()
-                                   bekci.Stop()
                                    bitti = False
-                                   Application.ExitThread()
+                                   Dim dialoglar As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                   dialoglar.ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
+                                   If dialoglar.Count = 0 Then Application.ExitThread()
                                End Sub
         bekci.Start()
         GetType(FrmKullaniciGiris).Assembly.EntryPoint.Invoke(Nothing, Nothing)

@@ -62,6 +62,34 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ''' <summary>
+        ''' Mono's Form drops WM_CLOSE for a form that a dialog has disabled or while a modal form is active,
+        ''' and its quit message ends only the innermost message loop. Closing the form that Application.Run
+        ''' shows (the first one open) then does what .NET does: its own FormClosing and FormClosed run, the
+        ''' dialogs' loops end without raising their FormClosing, and its next close ends the program.
+        ''' </summary>
+        Private bitiyor As Boolean
+
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            If m.Msg = &H10 AndAlso Not bitiyor AndAlso Application.OpenForms.Cast(Of Form)().FirstOrDefault() Is Me AndAlso Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Modal) Then
+                Dim kapanis As New FormClosingEventArgs(CloseReason.UserClosing, False)
+                OnFormClosing(kapanis)
+                If kapanis.Cancel Then Return
+                OnFormClosed(New FormClosedEventArgs(CloseReason.UserClosing))
+                bitiyor = True
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList()
+                    If TypeOf f Is XtraForm Then DirectCast(f, XtraForm).bitiyor = True
+                    f.DialogResult = DialogResult.Cancel
+                Next
+                Return
+            End If
+            MyBase.WndProc(m)
+        End Sub
+
+        Protected Overrides Sub OnFormClosing(ByVal e As FormClosingEventArgs)
+            If Not bitiyor Then MyBase.OnFormClosing(e)
+        End Sub
+
+        ''' <summary>
         ''' Skipped when the finalizer calls it: Mono's Form then detaches from an owner that may be
         ''' disposed already, and the layout that follows fails on the finalizer thread.
         ''' </summary>
